@@ -1,0 +1,120 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(),  _
+     Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module Resources
+        
+        Private resourceMan As Global.System.Resources.ResourceManager
+        
+        Private resourceCulture As Global.System.Globalization.CultureInfo
+        
+        '<summary>
+        '  Returns the cached ResourceManager instance used by this class.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("CockroachRun.Resources", GetType(Resources).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+        
+        '<summary>
+        '  Overrides the current thread's CurrentUICulture property for all
+        '  resource lookups using this strongly typed resource class.
+        '</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+        
+        Friend ReadOnly Property BackGround() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("BackGround", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Cheese() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Cheese", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property Header() As Global.System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("Header", resourceCulture)
+                Return CType(obj,Global.System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StartCounter() As Global.System.IO.UnmanagedMemoryStream
+            Get
+                Return ResourceManager.GetStream("StartCounter", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property StartFinish() As Global.System.IO.UnmanagedMemoryStream
+            Get
+                Return ResourceManager.GetStream("StartFinish", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strPlayer1() As String
+            Get
+                Return ResourceManager.GetString("strPlayer1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strPlayer2() As String
+            Get
+                Return ResourceManager.GetString("strPlayer2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strRoach1() As String
+            Get
+                Return ResourceManager.GetString("strRoach1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strRoach2() As String
+            Get
+                Return ResourceManager.GetString("strRoach2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strRoach3() As String
+            Get
+                Return ResourceManager.GetString("strRoach3", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strRoach4() As String
+            Get
+                Return ResourceManager.GetString("strRoach4", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property strRoach5() As String
+            Get
+                Return ResourceManager.GetString("strRoach5", resourceCulture)
+            End Get
+        End Property
+    End Module
+End Namespace
