@@ -46,9 +46,9 @@ Public Class GameIO
         End If
 
         fs = New FileStream(plrfile, FileMode.Open, FileAccess.Read)
-        ' Read and save must use the same encoding, or stored names come back as different
+        ' Read and save must use the same one-byte encoding, since every length byte counts
         ' characters.
-        br = New System.IO.BinaryReader(fs, System.Text.Encoding.Default)
+        br = New System.IO.BinaryReader(fs, System.Text.Encoding.GetEncoding(1251))
 
         If debugIt Then
             Debug.Write("Players Count ... ")
@@ -108,7 +108,7 @@ Public Class GameIO
     Public Shared Sub SavePlayers(ByVal debugIt As Boolean)
         ' FileMode.Create empties any existing file as soon as it opens.
         Dim fs2 As New FileStream(plrfile, FileMode.Create, FileAccess.Write)
-        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.Default)
+        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.GetEncoding(1251))
         Dim PlayerLoop As Byte
         Dim tempstr As String
 
@@ -182,7 +182,7 @@ Public Class GameIO
         End If
 
         fs = New FileStream(vcrfile, FileMode.Open, FileAccess.Read)
-        br = New System.IO.BinaryReader(fs, System.Text.Encoding.Default)
+        br = New System.IO.BinaryReader(fs, System.Text.Encoding.GetEncoding(1251))
 
         len = 0
         cnamebuffer = ""
@@ -255,7 +255,7 @@ Public Class GameIO
     ''' </summary>
     Public Shared Sub SaveRoaches(ByVal debugIt As Boolean)
         Dim fs2 As New FileStream(vcrfile, FileMode.Create, FileAccess.Write)
-        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.Default)
+        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.GetEncoding(1251))
         Dim roachloop As Byte
 
         If debugIt Then
