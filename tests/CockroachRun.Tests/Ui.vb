@@ -16,6 +16,7 @@ Module Ui
     Public Shown As New List(Of String)
     ''' <summary>Run once inside the next modal dialog that opens.</summary>
     Public OnDialog As Action(Of Form)
+    Private scriptFailure As ExceptionDispatchInfo
 
     ReadOnly Property Forms As Global.CockroachRun.My.MyProject.MyForms
         Get
@@ -31,7 +32,7 @@ Module Ui
         Dim failure As ExceptionDispatchInfo = Nothing
         Dim thread As New Thread(
             Sub()
-                Answers.Clear() : Shown.Clear() : OnDialog = Nothing
+                Answers.Clear() : Shown.Clear() : OnDialog = Nothing : scriptFailure = Nothing
                 Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
                 AddHandler timer.Tick, AddressOf Answer
                 timer.Start()
@@ -50,6 +51,7 @@ Module Ui
         thread.Join()
         Environment.CurrentDirectory = previous
         Directory.Delete(folder, True)
+        If scriptFailure IsNot Nothing Then scriptFailure.Throw()
         If failure IsNot Nothing Then failure.Throw()
     End Sub
 
@@ -63,7 +65,12 @@ Module Ui
             ElseIf f.Modal AndAlso f.Visible AndAlso OnDialog IsNot Nothing Then
                 Dim script = OnDialog
                 OnDialog = Nothing
-                script(f)
+                Try
+                    script(f)
+                Catch ex As Exception
+                    scriptFailure = ExceptionDispatchInfo.Capture(ex)
+                    f.Close()
+                End Try
             End If
         Next
     End Sub
@@ -79,10 +86,19 @@ Module Ui
     End Sub
 
     ''' <summary>Shows the main window as the program does, through its default instance.</summary>
-    Function ShowMain() As Global.CockroachRun.frmMain
+    Function ShowMain() As frmMain
         Dim main = Forms.frmMain
         main.Show()
         WaitUntil(Function() main.Visible)
         Return main
     End Function
+
+    ''' <summary>Clicks "Игроки и тараканы ...", runs the script in the dialog, then its OK.</summary>
+    Sub InPlayersDialog(main As frmMain, script As Action(Of frmPlayers))
+        OnDialog = Sub(f)
+                       script(DirectCast(f, frmPlayers))
+                       DirectCast(f, frmPlayers).cmdOk.PerformClick()
+                   End Sub
+        main.cmdPlayers.PerformClick()
+    End Sub
 End Module
