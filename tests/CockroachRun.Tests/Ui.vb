@@ -33,9 +33,12 @@ Module Ui
         Dim thread As New Thread(
             Sub()
                 Answers.Clear() : Shown.Clear() : OnDialog = Nothing : scriptFailure = Nothing
-                Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
-                AddHandler timer.Tick, AddressOf Answer
-                timer.Start()
+                ' Two timers: Mono does not tick a timer again while its own Tick runs, and a
+                ' dialog's script may open message boxes.
+                Dim answering As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                Dim scripting As New System.Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                AddHandler answering.Tick, AddressOf Answer
+                AddHandler scripting.Tick, AddressOf Script
                 Try
                     body()
                 Catch ex As Exception
@@ -44,7 +47,8 @@ Module Ui
                 For Each f In Application.OpenForms.Cast(Of Form).ToList()
                     f.Dispose()
                 Next
-                timer.Dispose()
+                answering.Dispose()
+                scripting.Dispose()
             End Sub)
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
@@ -57,16 +61,20 @@ Module Ui
 
     Private Sub Answer(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "MessageBoxForm" Then
-                If f.Visible AndAlso f.DialogResult = DialogResult.None Then
-                    Shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                    f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-                End If
-            ElseIf f.Modal AndAlso f.Visible AndAlso OnDialog IsNot Nothing Then
-                Dim script = OnDialog
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None Then
+                Shown.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    Private Sub Script(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.Visible AndAlso OnDialog IsNot Nothing AndAlso f.GetType().Name <> "MessageBoxForm" Then
+                Dim run = OnDialog
                 OnDialog = Nothing
                 Try
-                    script(f)
+                    run(f)
                 Catch ex As Exception
                     scriptFailure = ExceptionDispatchInfo.Capture(ex)
                     f.Close()
