@@ -179,7 +179,7 @@ Public Class frmMain
         ' After the dialog, names in existing stake rows are rewritten from the player number and
         ' lane number kept in the row.
         If (lvMoney.Items.Count <> 0) Then
-            For z As Byte = 0 To 4
+            For z As Byte = 0 To CByte(plrcount - 1)
                 For Each lvItem As ListViewItem In lvMoney.Items
                     If (CInt(lvItem.SubItems(4).Text) - 1) = z Then
                         lvItem.Text = GetPlayerName(players(z))
