@@ -13,6 +13,15 @@ Public Class BettingTests
         main.cmdAdd.PerformClick()
     End Sub
 
+    ''' <summary>Appends packed player records to the main window's players and its list.</summary>
+    Shared Sub AddPlayers(main As frmMain, ParamArray records As String())
+        For Each record In records
+            main.players(main.plrcount) = record
+            main.plrcount += 1
+        Next
+        main.RefreshPlayersCombo(0)
+    End Sub
+
     ''' <summary>Lets a started race run to its end, recording every text lblLeader shows.</summary>
     Shared Function RunRace(main As frmMain) As List(Of String)
         Dim seen As New List(Of String)
@@ -52,9 +61,7 @@ Public Class BettingTests
         Ui.Run(
             Sub()
                 Dim main = Ui.ShowMain()
-                main.players(2) = "04Коля200"
-                main.plrcount = 3
-                main.RefreshPlayersCombo(0)
+                AddPlayers(main, "04Коля200")
                 For i = 0 To 2
                     Bet(main, i, i, 25)
                 Next
@@ -104,11 +111,7 @@ Public Class BettingTests
         Ui.Run(
             Sub()
                 Dim main = Ui.ShowMain()
-                main.players(2) = "04Коля200"
-                main.players(3) = "04Петя200"
-                main.players(4) = "03Оля200"
-                main.plrcount = 5
-                main.RefreshPlayersCombo(0)
+                AddPlayers(main, "04Коля200", "04Петя200", "03Оля200")
                 For i = 0 To 4
                     Bet(main, i, i, 30 + 10 * i)
                 Next

@@ -166,11 +166,7 @@ Public Class PlayersDialogTests
         Ui.Run(
             Sub()
                 Dim main = Ui.ShowMain()
-                For i = 2 To 5
-                    main.players(i) = "07Игрок " & i & "200"
-                Next
-                main.plrcount = 6
-                main.RefreshPlayersCombo(0)
+                BettingTests.AddPlayers(main, "07Игрок 2200", "07Игрок 3200", "07Игрок 4200", "07Игрок 5200")
                 BettingTests.Bet(main, 5, 0, 25)
                 Ui.InPlayersDialog(main,
                     Sub(d)
