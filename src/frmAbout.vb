@@ -13,11 +13,20 @@ Public Class frmAbout
     End Sub
 
     Private Sub lblMailMe_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblMailMe.LinkClicked
-        Process.Start("mailto:author@mail.example?subject=VKCockroachRun")
+        OpenLink("mailto:author@mail.example?subject=VKCockroachRun")
     End Sub
 
     Private Sub lblSite_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSite.LinkClicked
-        Process.Start("http://www.software.example")
+        OpenLink("http://www.software.example")
+    End Sub
+
+    Private Sub OpenLink(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono's shell-execute of a URL fails even with an opener on PATH, so start the opener itself.
+            Process.Start("xdg-open", url)
+        End Try
     End Sub
 
     Private Sub tmrAnimateLogo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrAnimateLogo.Tick
