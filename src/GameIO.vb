@@ -49,59 +49,60 @@ Public Class GameIO
         ' Read and save must use the same one-byte encoding, since every length byte counts
         ' characters.
         br = New System.IO.BinaryReader(fs, System.Text.Encoding.GetEncoding(1251))
-
-        If debugIt Then
-            Debug.Write("Players Count ... ")
-        End If
-        plrcount = br.ReadByte
-        If debugIt Then
-            Debug.WriteLine(plrcount)
-        End If
-        If debugIt Then
-            Debug.WriteLine("")
-        End If
-
-        frmMain.plrcount = plrcount
-
-        len = 0
-        result = ""
-
-        ' frmMain.players must hold at least plrcount entries. A count of zero reads no names.
-        For plrloop = 1 To plrcount
-            Result = ""
+        Try
             If debugIt Then
-                Debug.Write("Reading length for player " & plrloop & " ... ")
+                Debug.Write("Players Count ... ")
             End If
-            ' ReadByte returns -1 at the end of the file, and -1 cannot become a Byte, so a
-            ' truncated file raises an exception here.
-            len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+            plrcount = br.ReadByte
             If debugIt Then
-                Debug.WriteLine(len)
+                Debug.WriteLine(plrcount)
             End If
             If debugIt Then
                 Debug.WriteLine("")
             End If
-            If debugIt Then
-                Debug.Write("Player " & plrloop & " data ... ")
-            End If
 
-            ' The writer stores each string's length as a 7-bit encoded prefix, which takes one
-            ' byte only for strings under 128 bytes. This loop reads the length as that single
-            ' byte, so names must stay shorter than 128 bytes.
-            For i = 0 To len - 1
-                Result &= br.ReadChar
+            frmMain.plrcount = plrcount
+
+            len = 0
+            result = ""
+
+            ' frmMain.players must hold at least plrcount entries. A count of zero reads no names.
+            For plrloop = 1 To plrcount
+                Result = ""
+                If debugIt Then
+                    Debug.Write("Reading length for player " & plrloop & " ... ")
+                End If
+                ' ReadByte returns -1 at the end of the file, and -1 cannot become a Byte, so a
+                ' truncated file raises an exception here.
+                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                If debugIt Then
+                    Debug.WriteLine(len)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
+                If debugIt Then
+                    Debug.Write("Player " & plrloop & " data ... ")
+                End If
+
+                ' The writer stores each string's length as a 7-bit encoded prefix, which takes one
+                ' byte only for strings under 128 bytes. This loop reads the length as that single
+                ' byte, so names must stay shorter than 128 bytes.
+                For i = 1 To len
+                    Result &= br.ReadChar
+                Next
+                If debugIt Then
+                    Debug.WriteLine(Result)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
+                frmMain.players(plrloop - 1) = Result
             Next
-            If debugIt Then
-                Debug.WriteLine(Result)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
-            frmMain.players(plrloop - 1) = Result
-        Next
-
-        br.Close()
-        fs.Close()
+        Finally
+            br.Close()
+            fs.Close()
+        End Try
 
     End Sub
 
@@ -183,70 +184,71 @@ Public Class GameIO
 
         fs = New FileStream(vcrfile, FileMode.Open, FileAccess.Read)
         br = New System.IO.BinaryReader(fs, System.Text.Encoding.GetEncoding(1251))
-
-        len = 0
-        cnamebuffer = ""
-        cstatbuffer = ""
-        For chloop = 0 To 4
+        Try
+            len = 0
             cnamebuffer = ""
             cstatbuffer = ""
-            If debugIt Then
-                Debug.Write("Reading length for roach name " & chloop + 1 & " ... ")
-            End If
-            len = Convert.ToByte(br.BaseStream.ReadByte, 10)
-            If debugIt Then
-                Debug.WriteLine(len)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
-            If debugIt Then
-                Debug.Write("Cockroach " & chloop + 1 & " name ... ")
-            End If
-            For i = 0 To len - 1
-                cnamebuffer &= br.ReadChar
-            Next
-            frmMain.Names(chloop) = cnamebuffer
-            If debugIt Then
-                Debug.WriteLine(cnamebuffer)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
+            For chloop = 0 To 4
+                cnamebuffer = ""
+                cstatbuffer = ""
+                If debugIt Then
+                    Debug.Write("Reading length for roach name " & chloop + 1 & " ... ")
+                End If
+                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                If debugIt Then
+                    Debug.WriteLine(len)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
+                If debugIt Then
+                    Debug.Write("Cockroach " & chloop + 1 & " name ... ")
+                End If
+                For i = 1 To len
+                    cnamebuffer &= br.ReadChar
+                Next
+                frmMain.Names(chloop) = cnamebuffer
+                If debugIt Then
+                    Debug.WriteLine(cnamebuffer)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
 
-            If debugIt Then
-                Debug.Write("Reading length for roach stats  " & chloop + 1 & " ... ")
-            End If
-            len = Convert.ToByte(br.BaseStream.ReadByte, 10)
-            If debugIt Then
-                Debug.WriteLine(len)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
-            If debugIt Then
-                Debug.Write("Cockroach " & chloop + 1 & " stats ... ")
-            End If
-            For j = 0 To len - 1
-                cstatbuffer &= br.ReadChar
+                If debugIt Then
+                    Debug.Write("Reading length for roach stats  " & chloop + 1 & " ... ")
+                End If
+                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                If debugIt Then
+                    Debug.WriteLine(len)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
+                If debugIt Then
+                    Debug.Write("Cockroach " & chloop + 1 & " stats ... ")
+                End If
+                For j = 1 To len
+                    cstatbuffer &= br.ReadChar
+                Next
+                If debugIt Then
+                    Debug.WriteLine(cstatbuffer)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
+                frmMain.Stats(chloop) = cstatbuffer
+                If debugIt Then
+                    Debug.WriteLine(cnamebuffer)
+                End If
+                If debugIt Then
+                    Debug.WriteLine("")
+                End If
             Next
-            If debugIt Then
-                Debug.WriteLine(cstatbuffer)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
-            frmMain.Stats(chloop) = cstatbuffer
-            If debugIt Then
-                Debug.WriteLine(cnamebuffer)
-            End If
-            If debugIt Then
-                Debug.WriteLine("")
-            End If
-        Next
-
-        br.Close()
-        fs.Close()
+        Finally
+            br.Close()
+            fs.Close()
+        End Try
 
     End Sub
 

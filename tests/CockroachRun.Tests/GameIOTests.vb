@@ -57,4 +57,20 @@ Public Class GameIOTests
                 End If
             End Sub)
     End Sub
+
+    <Fact>
+    Sub AnEmptyStoredPlayer_IsRead_AndTheNextOnesStillAre()
+        Ui.Run(
+            Sub()
+                Using w As New BinaryWriter(File.Create("players.vcr"), Encoding.GetEncoding(1251))
+                    w.Write(CByte(3))
+                    For Each record In {"04Вася200", "", "04Маша150"}
+                        w.Write(record)
+                    Next
+                End Using
+                Dim main = Ui.ShowMain()
+                Assert.Equal(3, main.plrcount)
+                Assert.Equal({"04Вася200", "", "04Маша150"}, main.players.Take(3))
+            End Sub)
+    End Sub
 End Class
