@@ -136,4 +136,24 @@ Public Class BettingTests
                 Assert.Equal(message, Ui.Shown.Last())
             End Sub)
     End Sub
+
+    <Fact>
+    Sub Settlement_StakesLeftForTheNextRace_AreCutToTheNewBalance_NoneGoesBelowZero()
+        Ui.Run(
+            Sub()
+                Dim main = Ui.ShowMain()
+                AddPlayers(main, "04Коля200", "04Петя200", "03Оля200")
+                For i = 0 To 4
+                    Bet(main, i, i, 200)
+                Next
+                For race = 1 To 2
+                    main.cmdStart.PerformClick()
+                    RunRace(main)
+                    For i = 0 To 4
+                        Dim r = Row(main, i)
+                        Assert.True(CLng(r(2)) <= CLng(r(3)) AndAlso CLng(r(3)) >= 0, String.Join(" ", r))
+                    Next
+                Next
+            End Sub)
+    End Sub
 End Class
