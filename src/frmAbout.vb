@@ -56,6 +56,9 @@ Public Class frmAbout
         gradientBrush = New Drawing2D.LinearGradientBrush(GradientStart, GradientEnd, Color.Brown, Color.Yellow)
 
         grfx.DrawString("GALDELIX Тарканьи бега", drawFont, gradientBrush, startPoint)
+        gradientBrush.Dispose()
+        drawFont.Dispose()
+        grfx.Dispose()
 
         currentGradientShift += gradiantStep
 

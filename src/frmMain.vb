@@ -234,6 +234,7 @@ Public Class frmMain
 
         For idx = 0 To 4
             graphs(idx).FillRectangle(System.Drawing.Brushes.White, 0, 0, picNum1.Width, picNum1.Height)
+            graphs(idx).Dispose()
         Next
 
         RedrawCockRoaches()
@@ -490,6 +491,7 @@ Public Class frmMain
             ' Clears a strip starting 10 px behind the new position to erase the previous frame.
             graphs(idx).FillRectangle(System.Drawing.Brushes.White, p.X - 10, 0, 60, picNum1.Height)
             graphs(idx).DrawImage(imgAnim.Images.Item(CType(CurFrame, Integer)), p)
+            graphs(idx).Dispose()
         Next
     End Sub
 
