@@ -106,7 +106,7 @@ Public Class frmMain
                 If (idx = (CInt(lvI.SubItems(4).Text) - 1)) Then
                     lvI.SubItems(3).Text = CType(GetPlayerMoney(players(idx)), String)
                     ' A stake left for the next race is cut down to the new balance, as in cmdAdd_Click.
-                    If (CLng(lvI.SubItems(2).Text) > GetPlayerMoney(players(idx))) Then lvI.SubItems(2).Text = lvI.SubItems(3).Text
+                    If (CLng(lvI.SubItems(2).Text) > CLng(lvI.SubItems(3).Text)) Then lvI.SubItems(2).Text = lvI.SubItems(3).Text
                 End If
             Next
         Next
