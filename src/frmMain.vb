@@ -23,7 +23,7 @@ Public Class frmMain
 
     Private Sub cmbPlayer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlayer.SelectedIndexChanged
         ' The stake cannot go above the selected player's current balance.
-        nudMoney.Maximum = Convert.ToInt64(GetPlayerMoney(players(cmbPlayer.SelectedIndex)))
+        nudMoney.Maximum = GetPlayerMoney(players(cmbPlayer.SelectedIndex))
         lblPlayerMoney.Text = "(Деньги игрока: " & GetPlayerMoney(players(cmbPlayer.SelectedIndex)) & " $)"
     End Sub
 
@@ -59,30 +59,26 @@ Public Class frmMain
         ' balance, 4 is the 1-based player number. cmdAdd_Click writes them in this order.
         Dim str As String = WinnerText.Replace("%1", Names(winner)).Replace("%2", (winner + 1).ToString()) + vbCrLf
         Dim cash As Long
-        Dim str2 As String
-        Dim str3 As String
         Dim cash2 As Long
 
         For Each lvI In lvMoney.Items
             ' Only the first character of "lane - name" is read, which holds because lanes are 1
             ' to 5.
             If (CDbl(lvI.SubItems(1).Text.Substring(0, 1)) = (winner + 1)) Then
-                str2 = GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))
-                cash = GetPlayerMoney(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))
+                cash = GetPlayerMoney(players(CInt(lvI.SubItems(4).Text) - 1))
 
                 ' A winner gets three times the stake added and keeps the stake. With 100 $ and a
                 ' stake of 25, a win gives 175 and a loss gives 75.
-                cash = CLng(cash + CDbl(CStr(CInt(lvI.SubItems(2).Text) * 3)))
-                players(CInt(CDbl(lvI.SubItems(4).Text) - 1)) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1))), cash)
-                str += msg1.Replace("%1", GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
+                cash += CInt(lvI.SubItems(2).Text) * 3
+                players(CInt(lvI.SubItems(4).Text) - 1) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1)), cash)
+                str += msg1.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
                 RefreshPlayersCombo(CByte(cmbPlayer.SelectedIndex))
 
             Else
-                str3 = GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))
-                cash2 = GetPlayerMoney(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))
-                cash2 = CLng(cash2 - CDbl(CStr(CInt(lvI.SubItems(2).Text))))
-                players(CInt(CDbl(lvI.SubItems(4).Text) - 1)) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1))), cash2)
-                str += msg2.Replace("%1", GetPlayerName(players(CInt(CDbl(lvI.SubItems(4).Text) - 1)))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
+                cash2 = GetPlayerMoney(players(CInt(lvI.SubItems(4).Text) - 1))
+                cash2 -= CInt(lvI.SubItems(2).Text)
+                players(CInt(lvI.SubItems(4).Text) - 1) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1)), cash2)
+                str += msg2.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
                 RefreshPlayersCombo(CByte(cmbPlayer.SelectedIndex))
 
             End If
@@ -93,10 +89,10 @@ Public Class frmMain
         ' increment.
         If (lvMoney.Items.Count <> 0) Then
             For idx = 0 To 4
-                Stats(idx) = CStr(frmPlayers.GetStats(Stats(idx), True)) + "\" + CStr(CInt(frmPlayers.GetStats(Stats(idx), False)) + 1)
+                Stats(idx) = CStr(frmPlayers.GetStats(Stats(idx), True)) + "\" + CStr(frmPlayers.GetStats(Stats(idx), False) + 1)
             Next
-            TempStat.wins = CInt(frmPlayers.GetStats(Stats(winner), True))
-            TempStat.games = CInt(frmPlayers.GetStats(Stats(winner), False))
+            TempStat.wins = frmPlayers.GetStats(Stats(winner), True)
+            TempStat.games = frmPlayers.GetStats(Stats(winner), False)
             TempStat.wins += 1
             Stats(winner) = CStr(TempStat.wins) + "\" + CStr(TempStat.games)
         End If
@@ -145,7 +141,7 @@ Public Class frmMain
 
             ' A new stake is cut down to the player's balance.
             If (nudMoney.Value > GetPlayerMoney(players(cmbPlayer.SelectedIndex))) Then
-                nudMoney.Value = CType(GetPlayerMoney(players(cmbPlayer.SelectedIndex)), Decimal)
+                nudMoney.Value = GetPlayerMoney(players(cmbPlayer.SelectedIndex))
             End If
 
             lvMoney.Items.Add(cmbPlayer.Text)
@@ -215,11 +211,11 @@ Public Class frmMain
         End If
 
         ' All lanes go back to the start before the countdown.
-        positions(0) = CType(0, Long)
-        positions(1) = CType(0, Long)
-        positions(2) = CType(0, Long)
-        positions(3) = CType(0, Long)
-        positions(4) = CType(0, Long)
+        positions(0) = 0
+        positions(1) = 0
+        positions(2) = 0
+        positions(3) = 0
+        positions(4) = 0
 
         ' Restarting the timer makes the first countdown tick come a full 750 ms after the click.
         tmrStart.Enabled = True
@@ -490,7 +486,7 @@ Public Class frmMain
             p.X = CType(positions(idx), Integer)
             ' Clears a strip starting 10 px behind the new position to erase the previous frame.
             graphs(idx).FillRectangle(System.Drawing.Brushes.White, p.X - 10, 0, 60, picNum1.Height)
-            graphs(idx).DrawImage(imgAnim.Images.Item(CType(CurFrame, Integer)), p)
+            graphs(idx).DrawImage(imgAnim.Images.Item(CurFrame), p)
             graphs(idx).Dispose()
         Next
     End Sub
