@@ -418,19 +418,17 @@ Public Class frmMain
         ' Finish is reached when the sprite's right edge meets the track's right edge.
         endpos = picNum1.Width - imgAnim.ImageSize.Width
 
-        Dim maxpos As Integer = -1
-        Dim maxind As Integer = 0
+        Dim maxind As Integer = -1
+        Dim maxpos As Integer = 0
 
         For idx = 0 To 4
-            ' maxind holds the largest position and maxpos its lane. The names are swapped
-            ' relative to their meaning.
-            If ((positions(idx)) > maxind) Then
-                maxind = CType(positions(idx), Integer)
-                maxpos = idx
+            If ((positions(idx)) > maxpos) Then
+                maxpos = CType(positions(idx), Integer)
+                maxind = idx
             End If
         Next
 
-        lblLeader.Text = Leading.Replace("%1", cmbCockroaches.Items(maxpos).ToString()).Replace("%2", (maxpos + 1).ToString)
+        lblLeader.Text = Leading.Replace("%1", cmbCockroaches.Items(maxind).ToString()).Replace("%2", (maxind + 1).ToString)
 
         For idx = 0 To 4
             ' The lowest lane index past the finish wins a tie.
