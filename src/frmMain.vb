@@ -378,7 +378,7 @@ Public Class frmMain
         Try
             ' The first term is 3 to 9, minus 0 to 3, plus 0 to 2. So with (3, 6, 3) a step is 0
             ' to 11 px and never negative.
-            Return CByte(Math.Round(MinVal + rand.NextDouble() * MaxVal) - Math.Round(CDbl(Rnd() * Substraction)) + Math.Round(CDbl(Rnd() * 2)))
+            Return CByte(Math.Round(MinVal + rand.NextDouble() * MaxVal) - Math.Round(Rnd() * Substraction) + Math.Round(Rnd() * 2))
         Catch ex As Exception
             Debug.WriteLine("Ошибка случайного сдвига")
             Return 4
