@@ -71,14 +71,14 @@ Public Class frmMain
                 ' stake of 25, a win gives 175 and a loss gives 75.
                 cash += CInt(lvI.SubItems(2).Text) * 3
                 players(CInt(lvI.SubItems(4).Text) - 1) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1)), cash)
-                str += msg1.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
+                str += GainText.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
                 RefreshPlayersCombo(CByte(cmbPlayer.SelectedIndex))
 
             Else
                 cash2 = GetPlayerMoney(players(CInt(lvI.SubItems(4).Text) - 1))
                 cash2 -= CInt(lvI.SubItems(2).Text)
                 players(CInt(lvI.SubItems(4).Text) - 1) = frmPlayers.CreatePlayerFromName(GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1)), cash2)
-                str += msg2.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
+                str += LossText.Replace("%1", GetPlayerName(players(CInt(lvI.SubItems(4).Text) - 1))).Replace("%2", lvI.SubItems(2).Text) + vbCrLf
                 RefreshPlayersCombo(CByte(cmbPlayer.SelectedIndex))
 
             End If
@@ -115,9 +115,9 @@ Public Class frmMain
 
     Const Leading As String = "Лидирует: %1, дорожка № %2"
     Const WinnerText As String = "Таракан %1 (дорожка № %2) выиграл"
-    Const msg1 As String = "%1 получает %2 $"
-    Const msg2 As String = "%1 теряет %2 $"
-    Const DebugText_1 As String = "Ставка игрока %1 была изменена на %2.Таракан: %3"
+    Const GainText As String = "%1 получает %2 $"
+    Const LossText As String = "%1 теряет %2 $"
+    Const StakeChangedText As String = "Ставка игрока %1 была изменена на %2.Таракан: %3"
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Dim fl As Boolean = False
@@ -133,7 +133,7 @@ Public Class frmMain
                 lvItem.SubItems(1).Text = (cmbCockroaches.SelectedIndex + 1).ToString + " - " + cmbCockroaches.SelectedItem.ToString()
                 lvItem.SubItems(2).Text = nudMoney.Value.ToString()
 
-                System.Diagnostics.Debug.WriteLine(DebugText_1.Replace("%1", cmbPlayer.Text).Replace("%2", nudMoney.Value.ToString).Replace("%3", cmbCockroaches.SelectedItem.ToString()))
+                System.Diagnostics.Debug.WriteLine(StakeChangedText.Replace("%1", cmbPlayer.Text).Replace("%2", nudMoney.Value.ToString).Replace("%3", cmbCockroaches.SelectedItem.ToString()))
             End If
         Next
 
