@@ -1,6 +1,6 @@
 Public Class frmAbout
     Protected currentGradientShift As Integer = 10
-    Protected gradiantStep As Integer = 5
+    Protected gradientStep As Integer = 5
     Dim grfx As Graphics
 
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -60,15 +60,15 @@ Public Class frmAbout
         drawFont.Dispose()
         grfx.Dispose()
 
-        currentGradientShift += gradiantStep
+        currentGradientShift += gradientStep
 
         ' Reversal tests equality, so the shift must land exactly on 500 or -500: from 10 in steps
         ' of 5 it hits 500 after 98 ticks, then steps of 4 cross between 500 and -500 in 250 ticks
         ' each way.
         If currentGradientShift = 500 Then 'if shift reaches 500, then reverse the shift direction
-            gradiantStep = -4
+            gradientStep = -4
         ElseIf currentGradientShift = -500 Then
-            gradiantStep = 4
+            gradientStep = 4
         End If
     End Sub
 End Class

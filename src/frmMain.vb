@@ -343,17 +343,17 @@ Public Class frmMain
         Return money
     End Function
 
-    Dim contdown As Byte = 3
+    Dim countdown As Byte = 3
     Private Sub tmrStart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrStart.Tick
-        lblLeader.Text = "Начало забега: " + contdown.ToString
+        lblLeader.Text = "Начало забега: " + countdown.ToString
         ' Ticks show 3, 2, 1, 0. The race starts on the 0 tick, and the counter is reset for the
         ' next race.
-        If (contdown = 0) Then
+        If (countdown = 0) Then
             Try
                 My.Computer.Audio.Play(My.Resources.StartCounter, AudioPlayMode.Background)
             Catch ex As Exception
             End Try
-            contdown = 3
+            countdown = 3
             GameOver = False
             tmrStart.Enabled = False
         Else
@@ -361,7 +361,7 @@ Public Class frmMain
                 My.Computer.Audio.Play(My.Resources.StartFinish, AudioPlayMode.Background)
             Catch ex As Exception
             End Try
-            contdown -= CByte(1)
+            countdown -= CByte(1)
         End If
     End Sub
     Private Sub tmrMove_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMove.Tick
@@ -373,12 +373,12 @@ Public Class frmMain
     End Sub
 
     Dim rand As New Random
-    Function RandMove(ByVal MinVal As Byte, ByVal MaxVal As Byte, ByVal Substraction As Byte) As Byte
+    Function RandMove(ByVal MinVal As Byte, ByVal MaxVal As Byte, ByVal Subtraction As Byte) As Byte
 
         Try
             ' The first term is 3 to 9, minus 0 to 3, plus 0 to 2. So with (3, 6, 3) a step is 0
             ' to 11 px and never negative.
-            Return CByte(Math.Round(MinVal + rand.NextDouble() * MaxVal) - Math.Round(Rnd() * Substraction) + Math.Round(Rnd() * 2))
+            Return CByte(Math.Round(MinVal + rand.NextDouble() * MaxVal) - Math.Round(Rnd() * Subtraction) + Math.Round(Rnd() * 2))
         Catch ex As Exception
             Debug.WriteLine("Ошибка случайного сдвига")
             Return 4

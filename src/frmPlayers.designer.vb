@@ -35,7 +35,7 @@ Partial Class frmPlayers
         Me.fraCockroaches = New System.Windows.Forms.GroupBox()
         Me.lblStatsValues = New System.Windows.Forms.Label()
         Me.lblStats = New System.Windows.Forms.Label()
-        Me.lblStaatistics = New System.Windows.Forms.Label()
+        Me.lblStatistics = New System.Windows.Forms.Label()
         Me.cmdCcrNewName = New System.Windows.Forms.Button()
         Me.txtCcrNewName = New System.Windows.Forms.TextBox()
         Me.lblCcrNewName = New System.Windows.Forms.Label()
@@ -219,7 +219,7 @@ Partial Class frmPlayers
         Me.fraCockroaches.BackColor = System.Drawing.Color.Transparent
         Me.fraCockroaches.Controls.Add(Me.lblStatsValues)
         Me.fraCockroaches.Controls.Add(Me.lblStats)
-        Me.fraCockroaches.Controls.Add(Me.lblStaatistics)
+        Me.fraCockroaches.Controls.Add(Me.lblStatistics)
         Me.fraCockroaches.Controls.Add(Me.cmdCcrNewName)
         Me.fraCockroaches.Controls.Add(Me.txtCcrNewName)
         Me.fraCockroaches.Controls.Add(Me.lblCcrNewName)
@@ -251,14 +251,14 @@ Partial Class frmPlayers
         Me.lblStats.TabIndex = 6
         Me.lblStats.Text = "Побед:" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Забегов:" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Процент побед:"
         '
-        'lblStaatistics
+        'lblStatistics
         '
-        Me.lblStaatistics.AutoSize = True
-        Me.lblStaatistics.Location = New System.Drawing.Point(8, 136)
-        Me.lblStaatistics.Name = "lblStaatistics"
-        Me.lblStaatistics.Size = New System.Drawing.Size(182, 13)
-        Me.lblStaatistics.TabIndex = 5
-        Me.lblStaatistics.Text = "Статистика выбранного таракана:"
+        Me.lblStatistics.AutoSize = True
+        Me.lblStatistics.Location = New System.Drawing.Point(8, 136)
+        Me.lblStatistics.Name = "lblStatistics"
+        Me.lblStatistics.Size = New System.Drawing.Size(182, 13)
+        Me.lblStatistics.TabIndex = 5
+        Me.lblStatistics.Text = "Статистика выбранного таракана:"
         '
         'cmdCcrNewName
         '
@@ -413,6 +413,6 @@ Partial Class frmPlayers
     Friend WithEvents cmdAllDefault As System.Windows.Forms.Button
     Friend WithEvents lblStatsValues As System.Windows.Forms.Label
     Friend WithEvents lblStats As System.Windows.Forms.Label
-    Friend WithEvents lblStaatistics As System.Windows.Forms.Label
+    Friend WithEvents lblStatistics As System.Windows.Forms.Label
     Friend WithEvents tipMain As System.Windows.Forms.ToolTip
 End Class
