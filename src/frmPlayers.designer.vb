@@ -26,7 +26,7 @@ Partial Class frmPlayers
         Me.cmdNewPlayer = New System.Windows.Forms.Button()
         Me.txtNewPlayer = New System.Windows.Forms.TextBox()
         Me.lblNewPlayer = New System.Windows.Forms.Label()
-        Me.cmbPlrNewName = New System.Windows.Forms.Button()
+        Me.cmdPlrNewName = New System.Windows.Forms.Button()
         Me.txtPlrNewName = New System.Windows.Forms.TextBox()
         Me.lblPlrNewName = New System.Windows.Forms.Label()
         Me.cmdPlrDelete = New System.Windows.Forms.Button()
@@ -57,7 +57,7 @@ Partial Class frmPlayers
         Me.fraPlayers.Controls.Add(Me.cmdNewPlayer)
         Me.fraPlayers.Controls.Add(Me.txtNewPlayer)
         Me.fraPlayers.Controls.Add(Me.lblNewPlayer)
-        Me.fraPlayers.Controls.Add(Me.cmbPlrNewName)
+        Me.fraPlayers.Controls.Add(Me.cmdPlrNewName)
         Me.fraPlayers.Controls.Add(Me.txtPlrNewName)
         Me.fraPlayers.Controls.Add(Me.lblPlrNewName)
         Me.fraPlayers.Controls.Add(Me.cmdPlrDelete)
@@ -132,20 +132,20 @@ Partial Class frmPlayers
         Me.lblNewPlayer.TabIndex = 7
         Me.lblNewPlayer.Text = "Новый игрок:"
         '
-        'cmbPlrNewName
+        'cmdPlrNewName
         '
-        Me.cmbPlrNewName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.cmdPlrNewName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmbPlrNewName.BackColor = System.Drawing.Color.Transparent
-        Me.cmbPlrNewName.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.cmbPlrNewName.ForeColor = System.Drawing.Color.Black
-        Me.cmbPlrNewName.Location = New System.Drawing.Point(8, 136)
-        Me.cmbPlrNewName.Name = "cmbPlrNewName"
-        Me.cmbPlrNewName.Size = New System.Drawing.Size(232, 23)
-        Me.cmbPlrNewName.TabIndex = 7
-        Me.cmbPlrNewName.Text = "Сменить"
-        Me.tipMain.SetToolTip(Me.cmbPlrNewName, "Применение нового имени")
-        Me.cmbPlrNewName.UseVisualStyleBackColor = False
+        Me.cmdPlrNewName.BackColor = System.Drawing.Color.Transparent
+        Me.cmdPlrNewName.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.cmdPlrNewName.ForeColor = System.Drawing.Color.Black
+        Me.cmdPlrNewName.Location = New System.Drawing.Point(8, 136)
+        Me.cmdPlrNewName.Name = "cmdPlrNewName"
+        Me.cmdPlrNewName.Size = New System.Drawing.Size(232, 23)
+        Me.cmdPlrNewName.TabIndex = 7
+        Me.cmdPlrNewName.Text = "Сменить"
+        Me.tipMain.SetToolTip(Me.cmdPlrNewName, "Применение нового имени")
+        Me.cmdPlrNewName.UseVisualStyleBackColor = False
         '
         'txtPlrNewName
         '
@@ -398,7 +398,7 @@ Partial Class frmPlayers
     Friend WithEvents lblPlayers As System.Windows.Forms.Label
     Friend WithEvents fraCockroaches As System.Windows.Forms.GroupBox
     Friend WithEvents lblNewPlayer As System.Windows.Forms.Label
-    Friend WithEvents cmbPlrNewName As System.Windows.Forms.Button
+    Friend WithEvents cmdPlrNewName As System.Windows.Forms.Button
     Friend WithEvents cmbCockroaches As System.Windows.Forms.ComboBox
     Friend WithEvents lblCockroaches As System.Windows.Forms.Label
     Friend WithEvents cmdNewPlayer As System.Windows.Forms.Button

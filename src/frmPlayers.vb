@@ -1,6 +1,6 @@
 Public Class frmPlayers
 
-    Private Sub cmbPlrNewName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPlrNewName.Click
+    Private Sub cmbPlrNewName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPlrNewName.Click
         Dim isPlrEqual As Boolean = False
 
         ' The check is case-insensitive and includes the selected player's own name, so a change

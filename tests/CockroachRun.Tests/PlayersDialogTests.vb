@@ -45,7 +45,7 @@ Public Class PlayersDialogTests
                         d.cmbPlayers.SelectedIndex = 1
                         For Each name In {"", "вАСЯ", "маша", "Даша"}
                             d.txtPlrNewName.Text = name
-                            d.cmbPlrNewName.PerformClick()
+                            d.cmdPlrNewName.PerformClick()
                         Next
                     End Sub)
                 Assert.Equal({"Вася", "Даша"}, Names(main))
@@ -145,7 +145,7 @@ Public Class PlayersDialogTests
                     Sub(d)
                         d.cmbPlayers.SelectedIndex = 1
                         d.txtPlrNewName.Text = "Даша"
-                        d.cmbPlrNewName.PerformClick()
+                        d.cmdPlrNewName.PerformClick()
                         d.txtNewPlayer.Text = "Коля"
                         d.cmdNewPlayer.PerformClick()
                         d.cmbCockroaches.SelectedIndex = 1
@@ -172,7 +172,7 @@ Public Class PlayersDialogTests
                     Sub(d)
                         d.cmbPlayers.SelectedIndex = 5
                         d.txtPlrNewName.Text = "Шестой"
-                        d.cmbPlrNewName.PerformClick()
+                        d.cmdPlrNewName.PerformClick()
                     End Sub)
                 Assert.Equal("Шестой", main.lvMoney.Items(0).Text)
                 BettingTests.Bet(main, 5, 2, 50)
