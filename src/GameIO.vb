@@ -68,13 +68,13 @@ Public Class GameIO
 
             ' frmMain.players must hold at least plrcount entries. A count of zero reads no names.
             For plrloop = 1 To plrcount
-                Result = ""
+                result = ""
                 If debugIt Then
                     Debug.Write("Reading length for player " & plrloop & " ... ")
                 End If
                 ' ReadByte returns -1 at the end of the file, and -1 cannot become a Byte, so a
                 ' truncated file raises an exception here.
-                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                len = Convert.ToByte(br.BaseStream.ReadByte)
                 If debugIt Then
                     Debug.WriteLine(len)
                 End If
@@ -89,15 +89,15 @@ Public Class GameIO
                 ' byte only for strings under 128 bytes. This loop reads the length as that single
                 ' byte, so names must stay shorter than 128 bytes.
                 For i = 1 To len
-                    Result &= br.ReadChar
+                    result &= br.ReadChar
                 Next
                 If debugIt Then
-                    Debug.WriteLine(Result)
+                    Debug.WriteLine(result)
                 End If
                 If debugIt Then
                     Debug.WriteLine("")
                 End If
-                frmMain.players(plrloop - 1) = Result
+                frmMain.players(plrloop - 1) = result
             Next
         Finally
             br.Close()
@@ -108,8 +108,8 @@ Public Class GameIO
 
     Public Shared Sub SavePlayers(ByVal debugIt As Boolean)
         ' FileMode.Create empties any existing file as soon as it opens.
-        Dim fs2 As New FileStream(plrfile, FileMode.Create, FileAccess.Write)
-        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.GetEncoding(1251))
+        Dim fs As New FileStream(plrfile, FileMode.Create, FileAccess.Write)
+        Dim bw As New System.IO.BinaryWriter(fs, System.Text.Encoding.GetEncoding(1251))
         Dim PlayerLoop As Byte
         Dim tempstr As String
 
@@ -156,7 +156,7 @@ Public Class GameIO
         Next
 
         bw.Close()
-        fs2.Close()
+        fs.Close()
     End Sub
 
 
@@ -194,7 +194,7 @@ Public Class GameIO
                 If debugIt Then
                     Debug.Write("Reading length for roach name " & chloop + 1 & " ... ")
                 End If
-                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                len = Convert.ToByte(br.BaseStream.ReadByte)
                 If debugIt Then
                     Debug.WriteLine(len)
                 End If
@@ -218,7 +218,7 @@ Public Class GameIO
                 If debugIt Then
                     Debug.Write("Reading length for roach stats  " & chloop + 1 & " ... ")
                 End If
-                len = Convert.ToByte(br.BaseStream.ReadByte, 10)
+                len = Convert.ToByte(br.BaseStream.ReadByte)
                 If debugIt Then
                     Debug.WriteLine(len)
                 End If
@@ -256,8 +256,8 @@ Public Class GameIO
     ''' Writes name before stats for racers 0 to 4, which is the order ReadRoaches expects.
     ''' </summary>
     Public Shared Sub SaveRoaches(ByVal debugIt As Boolean)
-        Dim fs2 As New FileStream(vcrfile, FileMode.Create, FileAccess.Write)
-        Dim bw As New System.IO.BinaryWriter(fs2, System.Text.Encoding.GetEncoding(1251))
+        Dim fs As New FileStream(vcrfile, FileMode.Create, FileAccess.Write)
+        Dim bw As New System.IO.BinaryWriter(fs, System.Text.Encoding.GetEncoding(1251))
         Dim roachloop As Byte
 
         If debugIt Then
@@ -287,7 +287,7 @@ Public Class GameIO
         Next
 
         bw.Close()
-        fs2.Close()
+        fs.Close()
     End Sub
 
 
