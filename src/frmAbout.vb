@@ -36,7 +36,7 @@ Public Class frmAbout
         Dim drawFont As Font = New Font("Arial", 22, FontStyle.Bold, GraphicsUnit.Point)
 
         Dim sizeText As SizeF
-        sizeText = New SizeF(grfx.MeasureString("GALDELIX Тарканьи бега", drawFont))
+        sizeText = grfx.MeasureString("GALDELIX Тарканьи бега", drawFont)
 
         Dim startPoint As PointF
         startPoint.X = (PicVKLogo.ClientSize.Width - sizeText.Width) / 2

@@ -149,7 +149,7 @@ Public Class frmPlayers
         txtCcrNewName.Text = cmbCockroaches.SelectedItem.ToString
         ' A racer with zero races shows "0 %" so the division below never runs with a zero
         ' divisor.
-        If GetStats(frmMain.Stats(cmbCockroaches.SelectedIndex), False) = "0" Then
+        If GetStats(frmMain.Stats(cmbCockroaches.SelectedIndex), False) = 0 Then
             rate = "0 %"
         Else
             ' For example, 3 wins in 10 races gives 30 %, rounded to two decimals.
